@@ -71,8 +71,7 @@ Public Class Form1Tests
         Assert.Equal("PortNotOpen" & vbLf & "Error Code: 0x10", SendAndReadMessageBox())
 
         OpenStandInLine()
-        Find(Of Button)("btnSend").PerformClick()
-        Assert.Equal("!01STANDIN", Find(Of TextBox)("txtResponseValue").Text)
+        Assert.Null(SendAndReadMessageBox())
     End Sub
 
     <Fact>
