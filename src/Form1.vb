@@ -24,6 +24,12 @@ Public Class Form1
     Private Sub btnOpenPort_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpenPort.Click
         ' Port and baud are joined with a comma, e.g. "COM1,115200".
         hPort = UART.Open(cmbPort.Text & "," & txtBaurdRate.Text) 'open port
+        If hPort = IntPtr.Zero Then
+            Dim LastError As UInteger = ErrHandling.GetLastError()
+            MessageBox.Show(CType(LastError, ErrCode).ToString() + vbLf + "Error Code: 0x" + LastError.ToString("X"))
+
+            Return
+        End If
         btnOpenPort.Enabled = False
         btnClosePort.Enabled = True
     End Sub

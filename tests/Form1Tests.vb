@@ -25,8 +25,8 @@ Public Class Form1Tests
         Find(Of Button)("btnOpenPort").PerformClick()
     End Sub
 
-    ' Clicks Send, then reads and closes the message box that it shows (Nothing where none shows).
-    Private Function SendAndReadMessageBox() As String
+    ' Clicks the button, then reads and closes the message box that it shows (Nothing where none shows).
+    Private Function ClickAndReadMessageBox(ByVal buttonName As String) As String
         Dim text As String = Nothing
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick,
@@ -41,7 +41,7 @@ Public Class Form1Tests
                 Next
             End Sub
         timer.Start()
-        Find(Of Button)("btnSend").PerformClick()
+        Find(Of Button)(buttonName).PerformClick()
         timer.Dispose()
         Return text
     End Function
@@ -61,6 +61,11 @@ Public Class Form1Tests
         Dim btnOpenPort As Button = Find(Of Button)("btnOpenPort")
         Dim btnClosePort As Button = Find(Of Button)("btnClosePort")
 
+        Find(Of ComboBox)("cmbPort").Text = "/tmp/i7kbasic-no-line"
+        Assert.Equal("PortOpenFailed" & vbLf & "Error Code: 0x11", ClickAndReadMessageBox("btnOpenPort"))
+        Assert.True(btnOpenPort.Enabled)
+        Assert.False(btnClosePort.Enabled)
+
         OpenStandInLine()
         Assert.False(btnOpenPort.Enabled)
         Assert.True(btnClosePort.Enabled)
@@ -68,10 +73,10 @@ Public Class Form1Tests
         btnClosePort.PerformClick()
         Assert.True(btnOpenPort.Enabled)
         Assert.False(btnClosePort.Enabled)
-        Assert.Equal("PortNotOpen" & vbLf & "Error Code: 0x10", SendAndReadMessageBox())
+        Assert.Equal("PortNotOpen" & vbLf & "Error Code: 0x10", ClickAndReadMessageBox("btnSend"))
 
         OpenStandInLine()
-        Assert.Null(SendAndReadMessageBox())
+        Assert.Null(ClickAndReadMessageBox("btnSend"))
     End Sub
 
     <Fact>
@@ -86,7 +91,7 @@ Public Class Form1Tests
     Public Sub FailedSend_ShowsTheErrorNameAndItsHexCode()
         OpenStandInLine()
         Find(Of TextBox)("txtSendValue").Text = "$02M"
-        Assert.Equal("ReplyTimeout" & vbLf & "Error Code: 0x1A", SendAndReadMessageBox())
+        Assert.Equal("ReplyTimeout" & vbLf & "Error Code: 0x1A", ClickAndReadMessageBox("btnSend"))
         Assert.Equal("", Find(Of TextBox)("txtResponseValue").Text)
     End Sub
 End Class
