@@ -34,13 +34,13 @@ Public Class Form1
         btnClosePort.Enabled = True
     End Sub
 
-    Private Sub btnClosePort_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClosePort.Click
+    Private Sub btnClosePort_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClosePort.Click
         UART.Close(hPort)
         btnClosePort.Enabled = False
         btnOpenPort.Enabled = True
     End Sub
 
-    Private Sub btnSend_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSend.Click
+    Private Sub btnSend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSend.Click
         ' Upper bound 19 gives a 20-byte reply buffer, and that length is passed as its size.
         Dim pRcvBuff(19) As Byte
         Dim bSuccess As Boolean
